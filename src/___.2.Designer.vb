@@ -1,0 +1,4 @@
+Partial Class 裝箱單
+    Inherits System.Windows.Forms.Form
+
+End Class
