@@ -12,7 +12,7 @@ Public Class 登入
             IO.File.Delete(Str & "\SYS-UPDATE.exe")
         End If
 
-        Target = "https://updates.example/ERP/HTOD-ERP/"
+        Target = System.Configuration.ConfigurationManager.AppSettings("Target")
 
         SQL_登入與系統權限.SQL_版本號()
         If dr1.Read Then

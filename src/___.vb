@@ -322,7 +322,7 @@ Partial Public Class 裝箱單
     ''' 首次進入 stays True for the whole of Load so that setting 語言_cb does not fire the relabel.
     ''' </summary>
     Private Sub 裝箱單_Load(sender As Object, e As EventArgs) Handles MyBase.Load
-        Me.MdiParent = BRAVIRO
+        Me.MdiParent = HT_ERP_SELLINGPI
         Me.WindowState = FormWindowState.Maximized
         Me.AutoScroll = True
         首次進入 = True

@@ -52,7 +52,7 @@ Public Class 系統使用者管理
     ''' 開啟表單設定
     ''' </summary>
     Private Sub 系統使用者管理_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        Me.MdiParent = NORREVEL_SELLINGPI
+        Me.MdiParent = HT_ERP_SELLINGPI
         Me.WindowState = FormWindowState.Maximized
         Me.AutoScroll = True
 

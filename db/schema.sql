@@ -1,0 +1,27 @@
+-- The add-on's own database (SQL Server, T-SQL): the tables and columns that the program reads and writes.
+CREATE TABLE 版本號管理 (系統認證版本號 NVARCHAR(20), 系統鎖定 BIT)
+GO
+INSERT INTO 版本號管理 (系統認證版本號, 系統鎖定) VALUES (N'2018110801', 0)
+GO
+CREATE TABLE 使用者權限管理表 (部門 NVARCHAR(50), 姓名 NVARCHAR(50), 帳號 NVARCHAR(100),
+    CC01 BIT, CC02 BIT, CC03 BIT, CC04 BIT, CC05 BIT, CC06 BIT, CC07 BIT, CC08 BIT, CC09 BIT, CC10 BIT, CC11 BIT)
+GO
+CREATE TABLE 系統綁定電腦資訊 (MAC碼 NVARCHAR(50), 硬碟ID NVARCHAR(50), 硬碟序列 NVARCHAR(100), 磁盘型態 NVARCHAR(100))
+GO
+CREATE TABLE 受訂控制表 (受訂單號 NVARCHAR(30), 受訂日期 DATETIME, 預交日期 DATETIME, 客戶編號 NVARCHAR(30), 客戶名稱 NVARCHAR(100),
+    統一編號 NVARCHAR(20), 連絡電話 NVARCHAR(50), 送貨地址 NVARCHAR(200), 傳真 NVARCHAR(50), 經辦業務 NVARCHAR(50),
+    交易方式 NVARCHAR(50), 備註 NVARCHAR(MAX), 幣別 NVARCHAR(10), 匯率 FLOAT)
+GO
+CREATE TABLE 受訂明細表 (流水號 NVARCHAR(20), 受訂單號 NVARCHAR(30), 產品編號 NVARCHAR(50), 產品名稱 NVARCHAR(200), 數量 FLOAT,
+    單位 NVARCHAR(10), 單價 FLOAT, 金額 FLOAT, 備註 NVARCHAR(MAX), 已轉發票 BIT, 訂單號 NVARCHAR(50), 貨號 NVARCHAR(50))
+GO
+CREATE TABLE 銷售發票控制表 (送貨單號 NVARCHAR(30), 客戶基本資料 NVARCHAR(MAX), 客戶名稱 NVARCHAR(100), 出貨日期 DATETIME,
+    經辦人員 NVARCHAR(50), 出貨地點 NVARCHAR(100), 運送到 NVARCHAR(100), 運送方式 NVARCHAR(50), 出貨方 NVARCHAR(100),
+    貿易通則 NVARCHAR(20), 出貨備註 NVARCHAR(MAX), 貨櫃 NVARCHAR(50), 貨櫃ID NVARCHAR(50), 貨櫃封條 NVARCHAR(50),
+    棧板數量 INT, 製造 NVARCHAR(100), 品牌 NVARCHAR(100))
+GO
+CREATE TABLE 銷售發票明細表 (流水號 NVARCHAR(20), 送貨單號 NVARCHAR(30), 品名 NVARCHAR(200), 描述 NVARCHAR(MAX), 受訂單號 NVARCHAR(30),
+    數量 FLOAT, 單價 FLOAT, 金額 FLOAT, 選擇 BIT, 受定流水號 NVARCHAR(20), 對方貨號 NVARCHAR(50))
+GO
+CREATE TABLE 訂單審查明細表 (流水號 NVARCHAR(20), 客戶訂單號 NVARCHAR(50))
+GO

@@ -1,0 +1,9 @@
+#!/usr/bin/env bash
+# Starts the databases and stand-ins, builds the program and starts it (under Xvfb when there is no display).
+set -euo pipefail
+root=$(cd "$(dirname "$0")/.." && pwd)
+bash "$root/scripts/services.sh"
+dotnet build "$root/src/RENVETOR.vbproj" -nologo -v q
+cd "$root/src/bin/Debug"
+export MONO_IOMAP=all
+if [ -n "${DISPLAY:-}" ]; then exec mono RENVETOR.exe; else exec xvfb-run -a -s "-screen 0 1280x1024x24" mono RENVETOR.exe; fi
