@@ -41,7 +41,13 @@ if [ "${1:-}" = test ]; then
   done
 fi
 
-if ! (exec 3<>/dev/tcp/127.0.0.1/14330) 2>/dev/null; then
-  nohup dotnet "$tds" 14330 "Host=127.0.0.1;Port=55432;Username=renvetor;Password=renvetor" >/tmp/renvetor-tds.log 2>&1 &
-  for _ in $(seq 50); do (exec 3<>/dev/tcp/127.0.0.1/14330) 2>/dev/null && break; sleep 0.2; done
+pkill -f "TdsServer.dll 14330" && sleep 0.5 || true
+nohup dotnet "$tds" 14330 "Host=127.0.0.1;Port=55432;Username=renvetor;Password=renvetor" >/tmp/renvetor-tds.log 2>&1 &
+for _ in $(seq 50); do (exec 3<>/dev/tcp/127.0.0.1/14330) 2>/dev/null && break; sleep 0.2; done
+
+# The update server: SYS-UPDATE.exe served over HTTP on 127.0.0.1:18080.
+dotnet build "$root/stubs/SysUpdate/SysUpdate.vbproj" -nologo -v q -o "$root/.run/update" >/dev/null
+if ! (exec 3<>/dev/tcp/127.0.0.1/18080) 2>/dev/null; then
+  nohup python3 -m http.server 18080 --bind 127.0.0.1 --directory "$root/.run/update" >/tmp/renvetor-update.log 2>&1 &
+  for _ in $(seq 50); do (exec 3<>/dev/tcp/127.0.0.1/18080) 2>/dev/null && break; sleep 0.2; done
 fi

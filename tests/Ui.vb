@@ -1,24 +1,51 @@
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
-''' <summary>Test helper: answers the message boxes that an action shows, and keeps their texts.</summary>
+''' <summary>Test helpers: answer the dialogs an action shows, and run fixed T-SQL on the test database.</summary>
 Friend Module Ui
-    Function Messages(action As Action) As List(Of String)
+    ''' <summary>Runs an action, closes each message box it shows and returns their texts; other
+    ''' dialogs are handed to answer.</summary>
+    Function Messages(action As Action, Optional answer As Action(Of Form) = Nothing) As List(Of String)
         Dim seen As New List(Of String)
         Dim timer As New Timer With {.Interval = 50}
         AddHandler timer.Tick,
             Sub()
-                For Each box As Form In Application.OpenForms.Cast(Of Form).Where(Function(f) f.GetType().Name = "MessageBoxForm").ToList()
-                    seen.Add(CStr(box.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(box)))
-                    box.Close()
+                For Each dialog As Form In Application.OpenForms.Cast(Of Form).Where(Function(f) f.Modal).ToList()
+                    If dialog.GetType().Name = "MessageBoxForm" Then
+                        seen.Add(CStr(dialog.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(dialog)))
+                        dialog.Close()
+                    ElseIf answer IsNot Nothing Then
+                        answer(dialog)
+                    End If
                 Next
             End Sub
         timer.Start()
         Try
             action()
-            Application.DoEvents()
+            For i As Integer = 1 To 5
+                Application.DoEvents()
+            Next
         Finally
             timer.Stop()
         End Try
         Return seen
     End Function
+
+    Sub RunSql(statement As String)
+        ConnOpen_SQL()
+        Call New SqlClient.SqlCommand(statement, conn1).ExecuteNonQuery()
+    End Sub
+
+    ''' <summary>Registers this computer through 系統綁定電腦資訊 when it is not registered yet.</summary>
+    Sub RegisterComputer()
+        Using form As New 系統綁定電腦資訊
+            Messages(Sub()
+                         form.Show()
+                         form.電腦註冊_tb.PerformClick()
+                     End Sub)
+        End Using
+    End Sub
+
+    Sub Press(box As TextBox, key As Char)
+        GetType(Control).GetMethod("OnKeyPress", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(box, {New KeyPressEventArgs(key)})
+    End Sub
 End Module
