@@ -49,6 +49,16 @@ Module 共用
     End Sub
 
     ''' <summary>
+    ''' Reads today's highest serial from dr1, as SQL_銷售發票明細表查詢 and SQL_受訂明細表查詢 leave it, and
+    ''' returns the next: yyyyMMdd and a four-digit counter.
+    ''' </summary>
+    Public Function 下一個流水號() As String
+        Dim 今日 As String = Format(Today, "yyyyMMdd")
+        If dr1.Read() Then Return 今日 & Format(CInt(Right(dr1("流水號").ToString, 4)) + 1, "0000")
+        Return 今日 & "0001"
+    End Function
+
+    ''' <summary>
     ''' Finds the box's text in the grid, starting after the last found cell, selects that cell and
     ''' records its row and column; both stay -1 when there is none.
     ''' </summary>

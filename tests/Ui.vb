@@ -45,6 +45,28 @@ Friend Module Ui
         End Using
     End Sub
 
+    ''' <summary>Raises the grid's CellClick as a click on that cell (row -1: its column header) does.</summary>
+    Sub ClickCell(grid As DataGridView, column As Integer, row As Integer)
+        Dim key As Object = GetType(DataGridView).GetField("CellClickEvent", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).GetValue(Nothing)
+        Dim events = CType(GetType(ComponentModel.Component).GetProperty("Events", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(grid), ComponentModel.EventHandlerList)
+        events(key).DynamicInvoke(grid, New DataGridViewCellEventArgs(column, row))
+    End Sub
+
+    ''' <summary>Shows a form as the main window's MDI child, as its menu does, with the given rights.</summary>
+    Function Opened(Of T As {Form, New})(ParamArray rights As Integer()) As T
+        For i As Integer = 1 To 11
+            CC(i) = rights.Contains(i)
+        Next
+        Global.RENVETOR.My.MyProject.Forms.HT_ERP_SELLINGPI.Show()
+        Dim form As New T
+        Messages(Sub() form.Show())
+        Return form
+    End Function
+
+    Function RowOf(grid As DataGridView, column As String, value As String) As Integer
+        Return grid.Rows.Cast(Of DataGridViewRow).Single(Function(r) r.Cells(column).Value.ToString = value).Index
+    End Function
+
     Sub Press(box As TextBox, key As Char)
         GetType(Control).GetMethod("OnKeyPress", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(box, {New KeyPressEventArgs(key)})
     End Sub
