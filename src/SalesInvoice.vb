@@ -1,3 +1,5 @@
+Imports Microsoft.Office.Interop
+
 Partial Public Class 銷售發票
     Private Sub 銷售發票_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Me.MdiParent = HT_ERP_SELLINGPI
@@ -350,5 +352,48 @@ Partial Public Class 銷售發票
         訂單號_tb.Text = ""
         Set_天心銷售單()
         Set_天心受訂明細()
+    End Sub
+
+    ''' <summary>The text of a cell: dates as yyyy/MM/dd, an empty cell as "".</summary>
+    Private Function 儲存格(列 As Integer, 欄 As Integer) As String
+        Dim 值 As Object = xlSheet.Cells(列, 欄).Value
+        If TypeOf 值 Is Date Then Return Format(值, "yyyy/MM/dd")
+        Return If(值 Is Nothing OrElse IsDBNull(值), "", 值.ToString)
+    End Function
+
+    ''' <summary>
+    ''' Imports one customer order from the first sheet of a workbook: row 1 holds the titles, each
+    ''' later row one order line, the header fields read from row 2.
+    ''' </summary>
+    Private Sub 導入受訂單_bt_Click(sender As Object, e As EventArgs) Handles 導入受訂單_bt.Click
+        If Not 有權限(5) Then Exit Sub
+        開啟檔案.Filter = "Excel|*.xls;*.xlsx"
+        開啟檔案.FileName = ""
+        If 開啟檔案.ShowDialog() <> DialogResult.OK Then Exit Sub
+
+        xlApp = New Excel.Application
+        Dim 活頁簿 As Excel.Workbook = xlApp.Workbooks.Open(開啟檔案.FileName)
+        xlSheet = 活頁簿.Worksheets(1)
+
+        SQL銷售系統管理.SQL_受訂控制表查詢(儲存格(2, 1))
+        If dr1.Read() Then
+            MsgBox("受訂單號已存在!!")
+        Else
+            SQL銷售系統管理.SQL_受訂控制表新增(儲存格(2, 1), 儲存格(2, 2), 儲存格(2, 3), 儲存格(2, 4), 儲存格(2, 5), 儲存格(2, 6), 儲存格(2, 7),
+                                         儲存格(2, 8), 儲存格(2, 9), 儲存格(2, 10), 儲存格(2, 11), 儲存格(2, 12), 儲存格(2, 13), 儲存格(2, 14))
+            Dim 列 As Integer = 2
+            Do While 儲存格(列, 1) <> ""
+                SQL銷售系統管理.SQL_受訂明細表查詢()
+                SQL銷售系統管理.SQL_受訂明細表新增(下一個流水號(), 儲存格(列, 1), 儲存格(列, 15), 儲存格(列, 16), 儲存格(列, 17), 儲存格(列, 18),
+                                             儲存格(列, 19), 儲存格(列, 20), 儲存格(列, 21), 儲存格(列, 22), 儲存格(列, 23))
+                列 += 1
+            Loop
+        End If
+
+        活頁簿.Close()
+        xlApp.Quit()
+        xlSheet = Nothing
+        xlApp = Nothing
+        Set_天心銷售單()
     End Sub
 End Class

@@ -141,6 +141,11 @@ Public Class LoginTests
             Assert.False(form.Visible)
             Dim main As HT_ERP_SELLINGPI = Application.OpenForms.OfType(Of HT_ERP_SELLINGPI)().Single()
             Assert.Equal({False, True, True}, {main.系統設定_mi.Enabled, main.銷售管理系統_mi.Enabled, main.銷售發票_mi.Enabled})
+            Messages(Sub() main.銷售發票_mi.PerformClick())
+            Dim invoice As 銷售發票 = Application.OpenForms.OfType(Of 銷售發票)().Single()
+            Assert.Same(main, invoice.MdiParent)
+            invoice.Close()
+            Assert.False(main.IsDisposed)
             main.Hide()
         End Using
         SQL_可用外掛人員刪除("amy")

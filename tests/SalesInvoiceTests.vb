@@ -94,7 +94,7 @@ Public Class SalesInvoiceTests
     Sub ChangesNeedTheirRights()
         Using form As 銷售發票 = Opened(Of 銷售發票)(3)
             form.送貨單號_tb.Text = "T7-INV"
-            For Each button As Button In {form.新增_bt, form.增加明細_bt, form.存檔_bt}
+            For Each button As Button In {form.新增_bt, form.增加明細_bt, form.存檔_bt, form.導入受訂單_bt}
                 Assert.Equal({"沒有資料編輯權限!!"}, Messages(Sub() button.PerformClick()))
             Next
             For Each button As Button In {form.刪除明細_bt, form.刪除發票_bt, form.刪除受訂單_bt}
@@ -102,6 +102,28 @@ Public Class SalesInvoiceTests
             Next
             SQL_銷售發票控制表查詢("T7-INV")
             Assert.False(dr1.Read())
+        End Using
+    End Sub
+
+    <Fact>
+    Sub OrderWorkbookIsImportedOnce()
+        Dim workbook As String = IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "data", "order.xlsx")
+        Using form As 銷售發票 = Opened(Of 銷售發票)(3, 5)
+            Assert.Empty(Messages(Sub() form.導入受訂單_bt.PerformClick(), Sub(dialog) PickFile(form.開啟檔案, dialog, Nothing)))
+            Assert.DoesNotContain("XL-ORDER-1", form.清單1_dgv.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells("受訂單號").Value.ToString))
+            Assert.Empty(Messages(Sub() form.導入受訂單_bt.PerformClick(), Sub(dialog) PickFile(form.開啟檔案, dialog, workbook)))
+            ClickCell(form.清單1_dgv, 0, RowOf(form.清單1_dgv, "受訂單號", "XL-ORDER-1"))
+            Assert.Equal({"Sample Customer Corp", "87654321", "urgent", "USD", "30.5"}, {form.客戶名稱_tb.Text, form.統一編號_tb.Text, form.備註_tb.Text, form.幣別_tb.Text, form.匯率_tb.Text})
+            Assert.Equal(New Date(2026, 12, 1), form.受訂日期_dtp.Value.Date)
+            Dim lines = form.清單1_1_dgv.Rows.Cast(Of DataGridViewRow)
+            Assert.Equal({"Valve body", "Flange"}, lines.Select(Function(r) r.Cells("產品名稱").Value.ToString))
+            Assert.Equal({"K-100", "K-200"}, lines.Select(Function(r) r.Cells("貨號").Value.ToString))
+            Assert.Equal({"14", "205"}, {form.總數量_lb.Text, form.總金額_lb.Text})
+            Dim serial As Long = CLng(lines.First().Cells("流水號").Value)
+            Assert.Equal(Format(Today, "yyyyMMdd"), serial.ToString.Substring(0, 8))
+            Assert.Equal(serial + 1, CLng(lines.Last().Cells("流水號").Value))
+            Assert.Equal({"受訂單號已存在!!"}, Messages(Sub() form.導入受訂單_bt.PerformClick(), Sub(dialog) PickFile(form.開啟檔案, dialog, workbook)))
+            Assert.Equal(2, form.清單1_1_dgv.Rows.Count)
         End Using
     End Sub
 End Class

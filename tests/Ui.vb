@@ -6,14 +6,17 @@ Friend Module Ui
     ''' dialogs are handed to answer.</summary>
     Function Messages(action As Action, Optional answer As Action(Of Form) = Nothing) As List(Of String)
         Dim seen As New List(Of String)
+        Dim answered As New HashSet(Of Form)
         Dim timer As New Timer With {.Interval = 50}
         AddHandler timer.Tick,
             Sub()
-                For Each dialog As Form In Application.OpenForms.Cast(Of Form).Where(Function(f) f.Modal).ToList()
+                Dim dialogs As List(Of Form) = Application.OpenForms.Cast(Of Form).Where(Function(f) f.Modal).ToList()
+                answered.IntersectWith(dialogs)
+                For Each dialog As Form In dialogs
                     If dialog.GetType().Name = "MessageBoxForm" Then
                         seen.Add(CStr(dialog.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(dialog)))
                         dialog.Close()
-                    ElseIf answer IsNot Nothing Then
+                    ElseIf answer IsNot Nothing AndAlso answered.Add(dialog) Then
                         answer(dialog)
                     End If
                 Next
@@ -57,8 +60,9 @@ Friend Module Ui
         For i As Integer = 1 To 11
             CC(i) = rights.Contains(i)
         Next
-        Global.RENVETOR.My.MyProject.Forms.HT_ERP_SELLINGPI.Show()
-        Dim form As New T
+        Dim main As HT_ERP_SELLINGPI = Global.RENVETOR.My.MyProject.Forms.HT_ERP_SELLINGPI
+        main.Show()
+        Dim form As New T With {.MdiParent = main}
         Messages(Sub() form.Show())
         Return form
     End Function
@@ -66,6 +70,15 @@ Friend Module Ui
     Function RowOf(grid As DataGridView, column As String, value As String) As Integer
         Return grid.Rows.Cast(Of DataGridViewRow).Single(Function(r) r.Cells(column).Value.ToString = value).Index
     End Function
+
+    ''' <summary>Answers a file dialog shown as dialogForm: picks the file, or cancels when there is none.</summary>
+    Sub PickFile(dialog As FileDialog, dialogForm As Form, file As String)
+        If file IsNot Nothing Then
+            GetType(FileDialog).GetField("fileNames", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).SetValue(dialog, {file})
+            GetType(FileDialog).GetField("disable_form_closed_event", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).SetValue(dialog, True)
+        End If
+        dialogForm.BeginInvoke(Sub() dialogForm.DialogResult = If(file Is Nothing, DialogResult.Cancel, DialogResult.OK))
+    End Sub
 
     Sub Press(box As TextBox, key As Char)
         GetType(Control).GetMethod("OnKeyPress", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(box, {New KeyPressEventArgs(key)})
