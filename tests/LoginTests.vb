@@ -127,6 +127,7 @@ Public Class LoginTests
     <Fact>
     Sub AccountLoginSetsTheRightsAndOpensTheMainWindow()
         SQL_可用外掛人員刪除("amy")
+        Global.RENVETOR.My.MyProject.Forms.HT_ERP_SELLINGPI = Nothing
         SQL_可用外掛人員新增("業務部", "王小美", "amy", False, True, True, False, False, False, False, False, False, False, False)
         Using form As 登入 = ShownLogin()
             form.帳號_tb.Text = ""
