@@ -44,6 +44,7 @@ Public Class SalesInvoiceTests
             form.送貨單號_tb.Text = ""
             Assert.Equal({"請輸入送貨單號!!"}, Messages(Sub() form.新增_bt.PerformClick()))
             Assert.Equal({"請先選擇或新增發票!!"}, Messages(Sub() form.增加明細_bt.PerformClick()))
+            Assert.Equal({"請先選擇或新增發票!!"}, Messages(Sub() form.列印_bt.PerformClick()))
             form.送貨單號_tb.Text = "T6-INV"
             form.客戶名稱_cb.Text = "客戶甲"
             form.運送到_cb.Text = "Keelung"
