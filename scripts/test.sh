@@ -1,7 +1,8 @@
 #!/usr/bin/env bash
-# Builds the program and runs its tests against fresh test databases.
+# Builds the program and runs its tests against fresh test databases, on a display of their own.
 set -euo pipefail
 root=$(cd "$(dirname "$0")/.." && pwd)
 bash "$root/scripts/services.sh" test
+source "$root/scripts/display.sh"
 cd "$root/tests"
-MONO_IOMAP=all xvfb-run -a -s "-screen 0 1600x1200x24" dotnet test
+MONO_IOMAP=all dotnet test
