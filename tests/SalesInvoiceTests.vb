@@ -92,6 +92,15 @@ Public Class SalesInvoiceTests
     End Sub
 
     <Fact>
+    Sub InvoiceLinesAreMarkedAndThePanelSwitchesLanguage()
+        PackingListTests.AddInvoice("SI-INV", "PL Customer")
+        Using form As 銷售發票 = Opened(Of 銷售發票)(3)
+            ClickCell(form.清單2_dgv, 0, RowOf(form.清單2_dgv, "送貨單號", "SI-INV"))
+            PackingListTests.MarkSwitchAndPick(form.清單2_1_dgv, form.語言_cb, form.金額大寫a_lb, form.送貨單號_lb, form.客戶名稱_cb, form.客戶資訊_tb)
+        End Using
+    End Sub
+
+    <Fact>
     Sub ChangesNeedTheirRights()
         Using form As 銷售發票 = Opened(Of 銷售發票)(3)
             form.送貨單號_tb.Text = "T7-INV"

@@ -48,11 +48,22 @@ Friend Module Ui
         End Using
     End Sub
 
-    ''' <summary>Raises the grid's CellClick as a click on that cell (row -1: its column header) does.</summary>
+    ''' <summary>Raises a control's event as the user's action does, through its handlers.</summary>
+    Sub Raise(control As Control, owner As Type, key As String, args As EventArgs)
+        Dim events = CType(GetType(ComponentModel.Component).GetProperty("Events", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(control), ComponentModel.EventHandlerList)
+        events(owner.GetField(key, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).GetValue(Nothing)).DynamicInvoke(control, args)
+    End Sub
+
+    ''' <summary>A click on a grid's cell (row -1: its column header).</summary>
     Sub ClickCell(grid As DataGridView, column As Integer, row As Integer)
-        Dim key As Object = GetType(DataGridView).GetField("CellClickEvent", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).GetValue(Nothing)
-        Dim events = CType(GetType(ComponentModel.Component).GetProperty("Events", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(grid), ComponentModel.EventHandlerList)
-        events(key).DynamicInvoke(grid, New DataGridViewCellEventArgs(column, row))
+        Raise(grid, GetType(DataGridView), "CellClickEvent", New DataGridViewCellEventArgs(column, row))
+    End Sub
+
+    ''' <summary>A click that selects a grid's cell and ends with the mouse button let go.</summary>
+    Sub ClickLine(grid As DataGridView, column As Integer, row As Integer)
+        grid.CurrentCell = grid(column, row)
+        Raise(grid, GetType(Control), "MouseUpEvent", New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0))
+        grid.Refresh()
     End Sub
 
     ''' <summary>Shows a form as the main window's MDI child, as its menu does, with the given rights.</summary>
