@@ -16,7 +16,7 @@ Partial Public Class 銷售發票
         Using 畫筆 As Graphics = Graphics.FromImage(畫面)
             畫筆.CopyFromScreen(區域.Location, Point.Empty, 區域.Size)
         End Using
-        Dim 文件 As New Printing.PrintDocument With {.DocumentName = 送貨單號_tb.Text}
+        Dim 文件 As New Printing.PrintDocument
         AddHandler 文件.PrintPage,
             Sub(s As Object, 頁 As Printing.PrintPageEventArgs)
                 頁.Graphics.PageUnit = GraphicsUnit.Point
