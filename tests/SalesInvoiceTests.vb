@@ -62,6 +62,7 @@ Public Class SalesInvoiceTests
             Assert.Equal({"產品T6-1", "T6-ORDER", "[K-T6-1]"}, {form.清單2_1_dgv.Rows(0).Cells("品名").Value, form.清單2_1_dgv.Rows(0).Cells("Line Ref.").Value, form.清單2_1_dgv.Rows(0).Cells("Description").Value})
             Assert.Equal({"4", "60", "SIXTY ONLY"}, {form.總數量a_lb.Text, form.總金額a_lb.Text, form.金額大寫a_lb.Text})
             Assert.Equal({True, True, False}, form.清單1_1_dgv.Rows.Cast(Of DataGridViewRow).Select(Function(r) CBool(r.Cells("已轉").Value)))
+            Assert.NotEqual(DBNull.Value, form.清單1_dgv.Rows(RowOf(form.清單1_dgv, "受訂單號", "T6-ORDER")).Cells("還未完單").Value)
             ClickCell(form.清單1_1_dgv, 3, 0)
             Assert.Equal({"請先選擇尚未轉發票的受訂明細!!"}, Messages(Sub() form.增加明細_bt.PerformClick()))
             ClickCell(form.清單1_1_dgv, 3, 2)
