@@ -46,6 +46,7 @@ Public Class 登入
                 My.Computer.Network.DownloadFile(Target & "SYS-UPDATE.exe", Str & "\SYS-UPDATE.exe")
                 Shell(Str & "\SYS-UPDATE.exe", AppWinStyle.NormalFocus)
                 Me.Close()
+                Exit Sub
             End If
         End If   '比對版本結束
 

@@ -86,7 +86,7 @@ Partial Public Class 裝箱單
         '格式
         清單2_1_dgv.Columns(7).DefaultCellStyle.Format = "#,##0"
         清單2_1_dgv.Columns(6).DefaultCellStyle.Format = "#,##0.00"
-        清單2_1_dgv.Columns(6).DefaultCellStyle.Format = "#,##0.00"
+        清單2_1_dgv.Columns(5).DefaultCellStyle.Format = "#,##0"
         '數字靠右
         清單2_1_dgv.Columns(7).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
         清單2_1_dgv.Columns(7).HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleCenter
@@ -116,8 +116,8 @@ Partial Public Class 裝箱單
             '選擇
             清單2_1_dgv.Rows(i).Cells("選擇").Value = False
             '計算數量總數
-            總數量a_lb.Text = CInt(總數量a_lb.Text) + 清單2_1_dgv.Rows(i).Cells("Quantity").Value
-            總金額a_lb.Text = CInt(總金額a_lb.Text) + 清單2_1_dgv.Rows(i).Cells("Amount").Value
+            總數量a_lb.Text = CDbl(總數量a_lb.Text) + 清單2_1_dgv.Rows(i).Cells("Quantity").Value
+            總金額a_lb.Text = CDbl(總金額a_lb.Text) + 清單2_1_dgv.Rows(i).Cells("Amount").Value
 
             ' An empty Description is replaced by the 件號 value in brackets, since the 件號 column
             ' itself is hidden.

@@ -110,8 +110,8 @@ Partial Public Class 銷售發票
                 清單1_1_dgv.Rows(I).Cells("已轉").Value = False
             End If
 
-            總數量_lb.Text = CInt(總數量_lb.Text) + 清單1_1_dgv.Rows(I).Cells("數量").Value
-            總金額_lb.Text = CInt(總金額_lb.Text) + 清單1_1_dgv.Rows(I).Cells("金額").Value
+            總數量_lb.Text = CDbl(總數量_lb.Text) + 清單1_1_dgv.Rows(I).Cells("數量").Value
+            總金額_lb.Text = CDbl(總金額_lb.Text) + 清單1_1_dgv.Rows(I).Cells("金額").Value
 
         Next
 
@@ -183,7 +183,7 @@ Partial Public Class 銷售發票
 
         Me.清單2_1_dgv.Columns(7).DefaultCellStyle.Format = "#,##0"
         Me.清單2_1_dgv.Columns(6).DefaultCellStyle.Format = "#,##0.00"
-        Me.清單2_1_dgv.Columns(6).DefaultCellStyle.Format = "#,##0.00"
+        Me.清單2_1_dgv.Columns(5).DefaultCellStyle.Format = "#,##0"
 
         Me.清單2_1_dgv.Columns(7).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
         Me.清單2_1_dgv.Columns(7).HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleCenter
@@ -209,10 +209,10 @@ Partial Public Class 銷售發票
             ' Column 0 is overwritten with a 1-based row number.
             Me.清單2_1_dgv.Rows(I).Cells(0).Value = I + 1
             Me.清單2_1_dgv.Rows(I).Cells("選擇").Value = False
-            ' This uses the same text-held running total as 總數量_lb above, so CInt rounds the total
-            ' to a whole number before each row is added.
-            Me.總數量a_lb.Text = CInt(Me.總數量a_lb.Text) + Me.清單2_1_dgv.Rows(I).Cells("Quantity").Value
-            Me.總金額a_lb.Text = CInt(Me.總金額a_lb.Text) + Me.清單2_1_dgv.Rows(I).Cells("Amount").Value
+            ' This uses the same text-held running total as 總數量_lb above; the total is rounded to a
+            ' whole number only once, after the loop.
+            Me.總數量a_lb.Text = CDbl(Me.總數量a_lb.Text) + Me.清單2_1_dgv.Rows(I).Cells("Quantity").Value
+            Me.總金額a_lb.Text = CDbl(Me.總金額a_lb.Text) + Me.清單2_1_dgv.Rows(I).Cells("Amount").Value
 
             ' A blank description is filled only when the row has a part number. The first 清單3 row
             ' whose 對方貨號 matches wins; with no match the part number is shown in brackets, e.g.

@@ -64,7 +64,6 @@ Public Class 系統使用者管理
     ''' 第2欄的值與下一筆不同時，在兩筆之間畫藍色分隔線
     ''' </summary>
     Private Sub 清單1_dgv_RowPostPaint(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewRowPostPaintEventArgs) Handles 清單1_dgv.RowPostPaint
-        Dim pen As New Pen(Color.Blue, 2)
         ' The last row has no next row to compare against. Exiting here keeps RowIndex + 1 in
         ' range.
         If e.RowIndex = 清單1_dgv.Rows.Count - 1 Then Exit Sub
@@ -79,13 +78,14 @@ Public Class 系統使用者管理
             ' The line ends at the visible edge of the columns while scrolled. For example, header
             ' 5 + columns 600 - offset 100 gives x2 = 505.
             x2 = x1 + 清單1_dgv.Columns.GetColumnsWidth(DataGridViewElementStates.Visible) - 清單1_dgv.HorizontalScrollingOffset
-            e.Graphics.DrawLine(pen, x1, y, x2, y)
+            Using pen As New Pen(Color.Blue, 2)
+                e.Graphics.DrawLine(pen, x1, y, x2, y)
+            End Using
         Else
 
         End If
     End Sub
     Private Sub 清單2_dgv_RowPostPaint(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewRowPostPaintEventArgs) Handles 清單2_dgv.RowPostPaint
-        Dim pen As New Pen(Color.Blue, 2)
         If e.RowIndex = 清單2_dgv.Rows.Count - 1 Then Exit Sub
         ' 清單2 is grouped by column 0 instead.
         If 清單2_dgv.Item(0, e.RowIndex).Value.ToString <> 清單2_dgv.Item(0, e.RowIndex + 1).Value.ToString Then
@@ -93,7 +93,9 @@ Public Class 系統使用者管理
             x1 = IIf(清單2_dgv.RowHeadersVisible, 清單2_dgv.RowHeadersWidth, 0)
             y = e.RowBounds.Top + e.RowBounds.Height - 1
             x2 = x1 + 清單2_dgv.Columns.GetColumnsWidth(DataGridViewElementStates.Visible) - 清單2_dgv.HorizontalScrollingOffset
-            e.Graphics.DrawLine(pen, x1, y, x2, y)
+            Using pen As New Pen(Color.Blue, 2)
+                e.Graphics.DrawLine(pen, x1, y, x2, y)
+            End Using
         Else
 
         End If

@@ -1,8 +1,8 @@
 Public Class PackingListTests
     Friend Shared Sub AddInvoice(invoice As String, customer As String)
         SQL_銷售發票控制表新增(invoice, customer & vbCrLf & "100 Example Road", customer, "2026/12/10", "王小美", "Taiwan", "Keelung", "SEA", "Sample Works", "FOB", "", "LCL", "C-1", "S-1", "3", "Made in Taiwan", "BRAND")
-        SQL_銷售發票明細表新增(invoice & "-1", invoice, "Valve body", "", "O-1", "10", "12.5", "125", "False", "", "K-1")
-        SQL_銷售發票明細表新增(invoice & "-2", invoice, "Flange", "Flange 2in", "O-1", "4", "20", "80", "False", "", "")
+        SQL_銷售發票明細表新增(invoice & "-1", invoice, "Valve body", "", "O-1", "10", "12.45", "124.5", "False", "", "K-1")
+        SQL_銷售發票明細表新增(invoice & "-2", invoice, "Flange", "Flange 2in", "O-1", "4", "20.125", "80.5", "False", "", "")
     End Sub
 
     ''' <summary>Line marking, the language switch and the customer picker, the same in both invoice forms.</summary>

@@ -2,7 +2,7 @@ Public Class SalesInvoiceTests
     Private Shared Sub AddOrder(order As String, ParamArray lines As String())
         SQL_受訂控制表新增(order, "2026/12/01", "2026/12/20", "C01", "客戶甲", "12345678", "02-1234", "台北", "02-5678", "王小美", "電匯", "備註", "USD", "30.5")
         For Each line As String In lines
-            SQL_受訂明細表新增(line, order, "P-" & line, "產品" & line, "2", "PCS", "15", "30", "", "PO-1", "K-" & line)
+            SQL_受訂明細表新增(line, order, "P-" & line, "產品" & line, "2", "PCS", "15.25", "30.5", "", "PO-1", "K-" & line)
         Next
     End Sub
 
@@ -21,7 +21,7 @@ Public Class SalesInvoiceTests
             Assert.Equal({"T5-ORDER", "客戶甲", "USD", "30.5"}, {form.訂單號_tb.Text, form.客戶名稱_tb.Text, form.幣別_tb.Text, form.匯率_tb.Text})
             Assert.Equal(New Date(2026, 12, 20), form.預交日期_dtp.Value.Date)
             Assert.Equal(2, form.清單1_1_dgv.Rows.Count)
-            Assert.Equal({"4", "60"}, {form.總數量_lb.Text, form.總金額_lb.Text})
+            Assert.Equal({"4", "61"}, {form.總數量_lb.Text, form.總金額_lb.Text})
             ClickCell(form.清單1_1_dgv, 3, 1)
             Assert.True(Chosen(form, "T5-2"))
             ClickCell(form.清單1_1_dgv, 3, 1)
@@ -60,7 +60,7 @@ Public Class SalesInvoiceTests
             Dim 今日 As String = Format(Today, "yyyyMMdd")
             Assert.Equal({今日 & "0001", 今日 & "0002"}, form.清單2_1_dgv.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells("流水號").Value.ToString))
             Assert.Equal({"產品T6-1", "T6-ORDER", "[K-T6-1]"}, {form.清單2_1_dgv.Rows(0).Cells("品名").Value, form.清單2_1_dgv.Rows(0).Cells("Line Ref.").Value, form.清單2_1_dgv.Rows(0).Cells("Description").Value})
-            Assert.Equal({"4", "60", "SIXTY ONLY"}, {form.總數量a_lb.Text, form.總金額a_lb.Text, form.金額大寫a_lb.Text})
+            Assert.Equal({"4", "61", "SIXTY ONE ONLY"}, {form.總數量a_lb.Text, form.總金額a_lb.Text, form.金額大寫a_lb.Text})
             Assert.Equal({True, True, False}, form.清單1_1_dgv.Rows.Cast(Of DataGridViewRow).Select(Function(r) CBool(r.Cells("已轉").Value)))
             Assert.NotEqual(DBNull.Value, form.清單1_dgv.Rows(RowOf(form.清單1_dgv, "受訂單號", "T6-ORDER")).Cells("還未完單").Value)
             ClickCell(form.清單1_1_dgv, 3, 0)
