@@ -3,16 +3,16 @@ Public Class 系統使用者管理
     ''' 設定DGV人員表
     ''' </summary>
     Private Sub Set_OD人員表()
-        Dim da_dgv2 As New DataSet
+        Dim ds As New DataSet
         清單1_dgv.DataSource = Nothing
-        da_dgv2.Clear()
+        ds.Clear()
         清單1_dgv.ColumnHeadersHeightSizeMode = DataGridViewColumnHeadersHeightSizeMode.EnableResizing
         清單1_dgv.ColumnHeadersHeight = 40
         清單1_dgv.AllowUserToAddRows = False
         Call SQL_OD人員表()
         ' Fill reads da, so the query setup call above has to run first.
-        da.Fill(da_dgv2)
-        清單1_dgv.DataSource = da_dgv2.Tables(0)
+        da.Fill(ds)
+        清單1_dgv.DataSource = ds.Tables(0)
         conn.Close()
         清單1_dgv.Columns(0).FillWeight = 30
         清單1_dgv.Columns(1).FillWeight = 60
@@ -28,15 +28,15 @@ Public Class 系統使用者管理
     ''' 設定外掛人員表
     ''' </summary>
     Private Sub Set_外掛人員表()
-        Dim da_dgv2 As New DataSet
+        Dim ds As New DataSet
         清單2_dgv.DataSource = Nothing
-        da_dgv2.Clear()
+        ds.Clear()
         清單2_dgv.ColumnHeadersHeightSizeMode = DataGridViewColumnHeadersHeightSizeMode.EnableResizing
         清單2_dgv.ColumnHeadersHeight = 40
         清單2_dgv.AllowUserToAddRows = False
         Call SQL_外掛使用者()
-        da1.Fill(da_dgv2)
-        清單2_dgv.DataSource = da_dgv2.Tables(0)
+        da1.Fill(ds)
+        清單2_dgv.DataSource = ds.Tables(0)
         conn1.Close()
         清單2_dgv.Columns(1).FillWeight = 60
         清單2_dgv.Columns(2).FillWeight = 60
@@ -103,7 +103,7 @@ Public Class 系統使用者管理
     ''' <summary>
     ''' 點選清單1時，將資料傳至部門、姓名、帳號，並在清單2中查詢該帳號，依查到的資料設定CheckBox
     ''' </summary>
-    Private Sub 清單1_dgv_CellContentClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles 清單1_dgv.CellClick
+    Private Sub 清單1_dgv_CellClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles 清單1_dgv.CellClick
         ' Clicks on the header row give RowIndex -1 and have no data to copy.
         If e.RowIndex = -1 Then Exit Sub
         部門_tb.Text = 清單1_dgv.Rows(e.RowIndex).Cells(1).Value.ToString
@@ -151,7 +151,7 @@ Public Class 系統使用者管理
     ''' <summary>
     ''' 點選清單2時，將資料分別傳至部門、姓名、帳號，並將CheckBox壓起來
     ''' </summary>
-    Private Sub 清單2_dgv_CellContentClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles 清單2_dgv.CellClick
+    Private Sub 清單2_dgv_CellClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles 清單2_dgv.CellClick
         If e.RowIndex = -1 Then Exit Sub
         部門_tb.Text = 清單2_dgv.Rows(e.RowIndex).Cells(0).Value.ToString
         姓名_tb.Text = 清單2_dgv.Rows(e.RowIndex).Cells(1).Value.ToString
@@ -171,7 +171,7 @@ Public Class 系統使用者管理
     ''' <summary>
     ''' 重新讀取，重新設定DGV
     ''' </summary>
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 重新讀取_bt.Click
+    Private Sub 重新讀取_bt_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 重新讀取_bt.Click
         Call Set_OD人員表()
         Call Set_外掛人員表()
     End Sub

@@ -66,7 +66,7 @@ Partial Class 裝箱單
     Friend WithEvents Label25 As Label
     Friend WithEvents Label26 As Label
     Friend WithEvents 統編_lb As Label
-    Friend WithEvents 品牌_tb As ComboBox
+    Friend WithEvents 品牌_cb As ComboBox
     Friend WithEvents 品牌_lb As Label
     Friend WithEvents Label30 As Label
     Friend WithEvents Label14 As Label

@@ -51,7 +51,7 @@ Partial Class 裝箱單
         Me.Label25 = New System.Windows.Forms.Label()
         Me.Label26 = New System.Windows.Forms.Label()
         Me.統編_lb = New System.Windows.Forms.Label()
-        Me.品牌_tb = New System.Windows.Forms.ComboBox()
+        Me.品牌_cb = New System.Windows.Forms.ComboBox()
         Me.品牌_lb = New System.Windows.Forms.Label()
         Me.Label30 = New System.Windows.Forms.Label()
         Me.Label14 = New System.Windows.Forms.Label()
@@ -157,7 +157,7 @@ Partial Class 裝箱單
         Me.Panel6.Controls.Add(Me.Label25)
         Me.Panel6.Controls.Add(Me.Label26)
         Me.Panel6.Controls.Add(Me.統編_lb)
-        Me.Panel6.Controls.Add(Me.品牌_tb)
+        Me.Panel6.Controls.Add(Me.品牌_cb)
         Me.Panel6.Controls.Add(Me.品牌_lb)
         Me.Panel6.Controls.Add(Me.Label30)
         Me.Panel6.Controls.Add(Me.Label14)
@@ -625,16 +625,16 @@ Partial Class 裝箱單
         Me.統編_lb.TabIndex = 846
         Me.統編_lb.Text = "VAT : "
         '
-        '品牌_tb
+        '品牌_cb
         '
-        Me.品牌_tb.Anchor = CType(((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left)  _
+        Me.品牌_cb.Anchor = CType(((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left)  _
             Or System.Windows.Forms.AnchorStyles.Right),System.Windows.Forms.AnchorStyles)
-        Me.品牌_tb.FormattingEnabled = true
-        Me.品牌_tb.Location = New System.Drawing.Point(68, 596)
-        Me.品牌_tb.Name = "品牌_tb"
-        Me.品牌_tb.Size = New System.Drawing.Size(528, 24)
-        Me.品牌_tb.TabIndex = 910
-        Me.品牌_tb.Text = "SAMPLE BRAND"
+        Me.品牌_cb.FormattingEnabled = true
+        Me.品牌_cb.Location = New System.Drawing.Point(68, 596)
+        Me.品牌_cb.Name = "品牌_cb"
+        Me.品牌_cb.Size = New System.Drawing.Size(528, 24)
+        Me.品牌_cb.TabIndex = 910
+        Me.品牌_cb.Text = "SAMPLE BRAND"
         '
         '品牌_lb
         '

@@ -137,9 +137,9 @@ Partial Public Class 裝箱單
     End Sub
 
     ''' <summary>
-    ''' This handles CellClick. A header click has row index -1 and has no row to read.
+    ''' A header click has row index -1 and has no row to read.
     ''' </summary>
-    Private Sub 清單2_dgv_CellContentClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles 清單2_dgv.CellClick
+    Private Sub 清單2_dgv_CellClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles 清單2_dgv.CellClick
         If e.RowIndex = -1 Then
             Exit Sub
         End If
@@ -160,7 +160,7 @@ Partial Public Class 裝箱單
         貨櫃封條_tb.Text = 清單2_dgv.Rows(e.RowIndex).Cells("貨櫃封條").Value.ToString
         棧板數_tb.Text = 清單2_dgv.Rows(e.RowIndex).Cells("棧板數量").Value.ToString
         製造_tb.Text = 清單2_dgv.Rows(e.RowIndex).Cells("製造").Value.ToString
-        品牌_tb.Text = 清單2_dgv.Rows(e.RowIndex).Cells("品牌").Value.ToString
+        品牌_cb.Text = 清單2_dgv.Rows(e.RowIndex).Cells("品牌").Value.ToString
 
         ' This must run after 送貨單號_tb is set, because the detail query is keyed by that text.
         Set_銷售單明細()
@@ -171,20 +171,18 @@ Partial Public Class 裝箱單
     Private Sub 清單2_1_dgv_MouseUp(sender As Object, e As MouseEventArgs) Handles 清單2_1_dgv.MouseUp
         If 清單2_1_dgv.SelectedCells.Count = 0 Then Exit Sub
 
-        ' srow holds the column index and scol the row index, so scol is the one used to pick the
-        ' row below.
-        Dim srow As Integer = 清單2_1_dgv.SelectedCells(0).ColumnIndex
-        Dim scol As Integer = 清單2_1_dgv.SelectedCells(0).RowIndex
+        Dim scol As Integer = 清單2_1_dgv.SelectedCells(0).ColumnIndex
+        Dim srow As Integer = 清單2_1_dgv.SelectedCells(0).RowIndex
 
         ' Column 2 is the only editable column, so a click there goes to editing instead of
         ' toggling the row's 選擇 mark.
-        If srow = 2 Then Exit Sub
+        If scol = 2 Then Exit Sub
 
         '設定行選擇
-        If 清單2_1_dgv.Rows(scol).Cells("選擇").Value = False Then
-            清單2_1_dgv.Rows(scol).Cells("選擇").Value = True
+        If 清單2_1_dgv.Rows(srow).Cells("選擇").Value = False Then
+            清單2_1_dgv.Rows(srow).Cells("選擇").Value = True
         Else
-            清單2_1_dgv.Rows(scol).Cells("選擇").Value = False
+            清單2_1_dgv.Rows(srow).Cells("選擇").Value = False
         End If
 
     End Sub
@@ -312,9 +310,9 @@ Partial Public Class 裝箱單
         Loop
 
         SQL銷售系統管理.SQL_銷售_品牌()
-        品牌_tb.Items.Clear()
+        品牌_cb.Items.Clear()
         Do While dr1.Read()
-            品牌_tb.Items.Add(dr1("品牌"))
+            品牌_cb.Items.Add(dr1("品牌"))
         Loop
     End Sub
 
@@ -343,7 +341,7 @@ Partial Public Class 裝箱單
         運送方式_tb.Text = ""
         棧板數_tb.Text = "0"
 
-        品牌_tb.Text = ""
+        品牌_cb.Text = ""
         客戶資訊_tb.Text = ""
         客戶名稱_cb.Text = ""
         貨櫃ID_tb.Text = ""
@@ -355,7 +353,7 @@ Partial Public Class 裝箱單
     ''' <summary>
     ''' The lists and dropdowns are loaded on Shown, after Load has reset the fields.
     ''' </summary>
-    Private Sub 銷售單據列印_Shown(sender As Object, e As EventArgs) Handles Me.Shown
+    Private Sub 裝箱單_Shown(sender As Object, e As EventArgs) Handles Me.Shown
         Set_銷售單()
         下拉清單刷新()
 

@@ -20,11 +20,7 @@ Partial Public Class 銷售發票
     Friend WithEvents 品牌_lb As Windows.Forms.Label
     Friend WithEvents 製造_lb As Windows.Forms.Label
     Friend WithEvents 運送到_cb As Windows.Forms.ComboBox
-    ''' <summary>
-    ''' This field is a ComboBox despite its _tb suffix, so code reading it must use ComboBox
-    ''' members.
-    ''' </summary>
-    Friend WithEvents 品牌_tb As Windows.Forms.ComboBox
+    Friend WithEvents 品牌_cb As Windows.Forms.ComboBox
     Friend WithEvents 貨櫃_cb As Windows.Forms.ComboBox
     Friend WithEvents 棧板數_tb As Windows.Forms.TextBox
     Friend WithEvents PLT_lb As Windows.Forms.Label

@@ -94,7 +94,7 @@ Partial Class 銷售發票
         Me.客戶資料_lb = New System.Windows.Forms.Label()
         Me.Label25 = New System.Windows.Forms.Label()
         Me.Label26 = New System.Windows.Forms.Label()
-        Me.品牌_tb = New System.Windows.Forms.ComboBox()
+        Me.品牌_cb = New System.Windows.Forms.ComboBox()
         Me.品牌_lb = New System.Windows.Forms.Label()
         Me.Label30 = New System.Windows.Forms.Label()
         Me.Label14 = New System.Windows.Forms.Label()
@@ -690,7 +690,7 @@ Partial Class 銷售發票
         Me.Panel6.Controls.Add(Me.Label25)
         Me.Panel6.Controls.Add(Me.Label26)
         Me.Panel6.Controls.Add(Me.統編_lb)
-        Me.Panel6.Controls.Add(Me.品牌_tb)
+        Me.Panel6.Controls.Add(Me.品牌_cb)
         Me.Panel6.Controls.Add(Me.品牌_lb)
         Me.Panel6.Controls.Add(Me.Label30)
         Me.Panel6.Controls.Add(Me.Label14)
@@ -1123,16 +1123,16 @@ Partial Class 銷售發票
         Me.Label26.TabIndex = 869
         Me.Label26.Text = "_____________________________________________________________________________________________________________"
         '
-        '品牌_tb
+        '品牌_cb
         '
-        Me.品牌_tb.Anchor = CType(((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left) _
+        Me.品牌_cb.Anchor = CType(((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left) _
             Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.品牌_tb.FormattingEnabled = True
-        Me.品牌_tb.Location = New System.Drawing.Point(68, 596)
-        Me.品牌_tb.Name = "品牌_tb"
-        Me.品牌_tb.Size = New System.Drawing.Size(533, 24)
-        Me.品牌_tb.TabIndex = 910
-        Me.品牌_tb.Text = "SAMPLE BRAND & SAMPLE LINE"
+        Me.品牌_cb.FormattingEnabled = True
+        Me.品牌_cb.Location = New System.Drawing.Point(68, 596)
+        Me.品牌_cb.Name = "品牌_cb"
+        Me.品牌_cb.Size = New System.Drawing.Size(533, 24)
+        Me.品牌_cb.TabIndex = 910
+        Me.品牌_cb.Text = "SAMPLE BRAND & SAMPLE LINE"
         '
         '品牌_lb
         '

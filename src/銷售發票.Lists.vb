@@ -218,15 +218,15 @@ Partial Public Class 銷售發票
             ' whose 對方貨號 matches wins; with no match the part number is shown in brackets, e.g.
             ' "[A123]".
             If Me.清單2_1_dgv.Rows(I).Cells("Description").Value.ToString = "" And Me.清單2_1_dgv.Rows(I).Cells("件號").Value.ToString <> "" Then
-                Dim Description As Boolean = False
+                Dim 找到描述 As Boolean = False
                 For J As Integer = 0 To Me.清單3_dgv.Rows.Count - 1
                     If Me.清單2_1_dgv.Rows(I).Cells("件號").Value.ToString = Me.清單3_dgv.Rows(J).Cells("對方貨號").Value.ToString Then
                         Me.清單2_1_dgv.Rows(I).Cells("Description").Value = Me.清單3_dgv.Rows(J).Cells("描述").Value.ToString
-                        Description = True
+                        找到描述 = True
                         Exit For
                     End If
                 Next
-                If Description = False Then
+                If 找到描述 = False Then
                     Me.清單2_1_dgv.Rows(I).Cells("Description").Value = "[" & Me.清單2_1_dgv.Rows(I).Cells("件號").Value.ToString & "]"
                 End If
 

@@ -22,7 +22,7 @@ Partial Public Class 銷售發票
         運送方式_tb.Text = ""
         棧板數_tb.Text = "0"
 
-        品牌_tb.Text = ""
+        品牌_cb.Text = ""
         客戶資訊_tb.Text = ""
         客戶名稱_cb.Text = ""
         貨櫃ID_tb.Text = ""
@@ -65,9 +65,9 @@ Partial Public Class 銷售發票
         Loop
 
         SQL銷售系統管理.SQL_銷售_品牌()
-        品牌_tb.Items.Clear()
+        品牌_cb.Items.Clear()
         Do While dr1.Read()
-            品牌_tb.Items.Add(dr1("品牌"))
+            品牌_cb.Items.Add(dr1("品牌"))
         Loop
     End Sub
 
@@ -132,7 +132,7 @@ Partial Public Class 銷售發票
         貨櫃封條_tb.Text = 清單2_dgv.Rows(e.RowIndex).Cells("貨櫃封條").Value.ToString
         棧板數_tb.Text = 清單2_dgv.Rows(e.RowIndex).Cells("棧板數量").Value.ToString
         製造_tb.Text = 清單2_dgv.Rows(e.RowIndex).Cells("製造").Value.ToString
-        品牌_tb.Text = 清單2_dgv.Rows(e.RowIndex).Cells("品牌").Value.ToString
+        品牌_cb.Text = 清單2_dgv.Rows(e.RowIndex).Cells("品牌").Value.ToString
 
         Set_銷售單明細()
     End Sub
@@ -140,16 +140,16 @@ Partial Public Class 銷售發票
     Private Sub 清單2_1_dgv_MouseUp(sender As Object, e As MouseEventArgs) Handles 清單2_1_dgv.MouseUp
         If 清單2_1_dgv.SelectedCells.Count = 0 Then Exit Sub
 
-        Dim srow As Integer = 清單2_1_dgv.SelectedCells(0).ColumnIndex
-        Dim scol As Integer = 清單2_1_dgv.SelectedCells(0).RowIndex
+        Dim scol As Integer = 清單2_1_dgv.SelectedCells(0).ColumnIndex
+        Dim srow As Integer = 清單2_1_dgv.SelectedCells(0).RowIndex
 
-        If srow = 2 Then Exit Sub
+        If scol = 2 Then Exit Sub
 
         '設定行選擇
-        If 清單2_1_dgv.Rows(scol).Cells("選擇").Value = False Then
-            清單2_1_dgv.Rows(scol).Cells("選擇").Value = True
+        If 清單2_1_dgv.Rows(srow).Cells("選擇").Value = False Then
+            清單2_1_dgv.Rows(srow).Cells("選擇").Value = True
         Else
-            清單2_1_dgv.Rows(scol).Cells("選擇").Value = False
+            清單2_1_dgv.Rows(srow).Cells("選擇").Value = False
         End If
     End Sub
 
@@ -272,7 +272,7 @@ Partial Public Class 銷售發票
         End If
         SQL銷售系統管理.SQL_銷售發票控制表新增(送貨單號_tb.Text, 客戶資訊_tb.Text, 客戶名稱_cb.Text, Format(出貨日期_dtp.Value, "yyyy/MM/dd"), 開單人員_tb.Text,
                                         出貨地點_tb.Text, 運送到_cb.Text, 運送方式_tb.Text, 出貨方_tb.Text, 貿易方式_cb.Text, 出貨備註_tb.Text,
-                                        貨櫃_cb.Text, 貨櫃ID_tb.Text, 貨櫃封條_tb.Text, 棧板數_tb.Text, 製造_tb.Text, 品牌_tb.Text)
+                                        貨櫃_cb.Text, 貨櫃ID_tb.Text, 貨櫃封條_tb.Text, 棧板數_tb.Text, 製造_tb.Text, 品牌_cb.Text)
         Set_銷售單()
         Set_銷售單明細()
         下拉清單刷新()
@@ -301,7 +301,7 @@ Partial Public Class 銷售發票
         If Not 有權限(5) OrElse Not 發票已開啟() Then Exit Sub
         SQL銷售系統管理.SQL_銷售發票控制表修改(送貨單號_tb.Text, 客戶資訊_tb.Text, 客戶名稱_cb.Text, Format(出貨日期_dtp.Value, "yyyy/MM/dd"), 開單人員_tb.Text,
                                         出貨地點_tb.Text, 運送到_cb.Text, 運送方式_tb.Text, 出貨方_tb.Text, 貿易方式_cb.Text, 出貨備註_tb.Text,
-                                        貨櫃_cb.Text, 貨櫃ID_tb.Text, 貨櫃封條_tb.Text, 棧板數_tb.Text, 製造_tb.Text, 品牌_tb.Text)
+                                        貨櫃_cb.Text, 貨櫃ID_tb.Text, 貨櫃封條_tb.Text, 棧板數_tb.Text, 製造_tb.Text, 品牌_cb.Text)
         清單2_1_dgv.EndEdit()
         For Each row As DataGridViewRow In 清單2_1_dgv.Rows
             SQL銷售系統管理.SQL_銷售發票明細表修改(row.Cells("流水號").Value.ToString, row.Cells("Description").Value.ToString)

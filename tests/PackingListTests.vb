@@ -32,7 +32,7 @@ Public Class PackingListTests
             ClickCell(form.清單2_dgv, 0, -1)
             Assert.Equal("", form.送貨單號_tb.Text)
             ClickCell(form.清單2_dgv, 0, RowOf(form.清單2_dgv, "送貨單號", "PL-INV"))
-            Assert.Equal({"PL-INV", "Keelung", "FOB", "3", "BRAND"}, {form.送貨單號_tb.Text, form.運送到_cb.Text, form.貿易方式_cb.Text, form.棧板數_tb.Text, form.品牌_tb.Text})
+            Assert.Equal({"PL-INV", "Keelung", "FOB", "3", "BRAND"}, {form.送貨單號_tb.Text, form.運送到_cb.Text, form.貿易方式_cb.Text, form.棧板數_tb.Text, form.品牌_cb.Text})
             Assert.Equal({"1", "2"}, form.清單2_1_dgv.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells(0).Value.ToString))
             Assert.Equal({"[K-1]", "Flange 2in"}, form.清單2_1_dgv.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells("Description").Value.ToString))
             Assert.Equal({"14", "205", "14", "TWO HUNDRED FIVE ONLY"}, {form.總數量a_lb.Text, form.總金額a_lb.Text, form.總數量b_lb.Text, form.金額大寫a_lb.Text})
