@@ -1,6 +1,3 @@
-Imports System.ComponentModel
-Imports Npgsql
-
 Partial Public Class 裝箱單
     Inherits System.Windows.Forms.Form
 

@@ -1,7 +1,3 @@
-Imports System.CodeDom
-Imports System.Runtime.InteropServices
-Imports System.Runtime.InteropServices.ComTypes
-Imports System.Security.Cryptography
 Imports Microsoft.Office.Interop
 
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
@@ -48,28 +44,12 @@ Partial Public Class 銷售發票
     Friend WithEvents 客戶資訊_cb As Windows.Forms.ComboBox
     Friend WithEvents 幣別_tb As Windows.Forms.TextBox
     Friend WithEvents Label2 As Windows.Forms.Label
-    ''' <summary>
-    ''' 匯率_tb is a plain TextBox, so the rate arrives as free text and must be parsed before any
-    ''' arithmetic. Empty or non-numeric input is not rejected by the control.
-    ''' </summary>
     Friend WithEvents 匯率_tb As Windows.Forms.TextBox
     Friend WithEvents Label3 As Windows.Forms.Label
     Friend WithEvents 清單3_dgv As Windows.Forms.DataGridView
 
-    ''' <summary>
-    ''' Excel is driven through COM interop. Its process stays alive until Quit is called and every
-    ''' COM reference, including workbooks and sheets, is released through Marshal.
-    ''' </summary>
     Private xlApp As Excel.Application
-    ''' <summary>
-    ''' ReadOnly allows assignment only in this declaration or in a constructor of this class. A
-    ''' method that opens a workbook cannot store it here.
-    ''' </summary>
     Private ReadOnly xlBook As Excel.Workbook
-    ''' <summary>
-    ''' This sheet is a COM reference as well. Release it before the application object, or the
-    ''' Excel process can outlive the form.
-    ''' </summary>
     Private xlSheet As Excel.Worksheet
 
 End Class

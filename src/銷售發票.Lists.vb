@@ -1,9 +1,3 @@
-Imports System.Data.SqlClient
-Imports System.Data
-Imports System.Drawing.Printing
-Imports System.Data.OleDb
-Imports Npgsql
-
 Partial Public Class 銷售發票
     Inherits System.Windows.Forms.Form
 

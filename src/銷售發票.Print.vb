@@ -1,5 +1,3 @@
-Imports Npgsql
-
 Partial Public Class 銷售發票
     Inherits System.Windows.Forms.Form
 
